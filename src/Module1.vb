@@ -23,6 +23,27 @@ Module Module1
     Friend iniStartWith As String
 
     ''' <summary>
+    ''' Returns the value under key n in the named section of the filter file at iniPath, without
+    ''' surrounding spaces, or Nothing when the section or the key is not there. Section and key
+    ''' names match whatever their case.
+    ''' </summary>
+    Public Function GetINIValue(ByVal iniPath As String, ByVal section As String, ByVal n As Integer) As String
+        Dim inSection As Boolean = False
+        For Each iniLine As String In File.ReadAllLines(iniPath)
+            Dim trimmed As String = iniLine.Trim()
+            If trimmed.StartsWith("[") AndAlso trimmed.EndsWith("]") Then
+                inSection = String.Equals(trimmed.Trim("[]".ToCharArray).Trim(), section, StringComparison.OrdinalIgnoreCase)
+            ElseIf inSection AndAlso trimmed.Contains("=") Then
+                Dim equalsAt As Integer = trimmed.IndexOf("=")
+                If trimmed.Substring(0, equalsAt).Trim() = n.ToString Then
+                    Return trimmed.Substring(equalsAt + 1).Trim()
+                End If
+            End If
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
     ''' Adds to lstCB1Result the lines of lstOriginal whose text starts with any StartsWith value of
     ''' the filter file chosen in cb1. Values are read by number n, from 1 to 50.
     ''' </summary>
@@ -925,9 +946,9 @@ Module Module1
         Dim fileName As String
         For Each fileName In fileEntries
             Dim TextBeforeMe As String
-            ' LastIndexOf gives -1 when there is no backslash, and adding 1 turns that into 0,
-            ' which keeps the whole string.
-            TextBeforeMe = fileName.Substring(fileName.LastIndexOf("\") + 1)
+            ' GetFileName drops the folder at the separator that the system gives: "\" on Windows,
+            ' "/" under Mono elsewhere.
+            TextBeforeMe = Path.GetFileName(fileName)
             frmEasyLog.cb1.Items.Add(TextBeforeMe)
             frmEasyLog.cb2.Items.Add(TextBeforeMe)
         Next fileName
