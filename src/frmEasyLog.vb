@@ -456,6 +456,7 @@ Partial Public Class frmEasyLog
                 lblquickTotal.Refresh()
             End If
         End If
+        lblquickTotal.Text = lstQuick.Items.Count.ToString("00000")
         ' Export and compare are enabled even when the result is empty.
         btnExportQuick.Enabled = True
         btnCompareQuick.Enabled = True
