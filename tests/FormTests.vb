@@ -49,6 +49,13 @@ Public Class FormTests
         combo.SelectedIndex = combo.Items.IndexOf(fileName)
     End Sub
 
+    Private Shared Sub RunBothFilters(ByVal form As frmEasyLog)
+        SelectFilter(form.cb1, "First.ini")
+        Press(form.btnExe1st)
+        SelectFilter(form.cb2, "Second.ini")
+        Press(form.btnExe2nd)
+    End Sub
+
     <Fact>
     Public Sub StartCreatesFoldersAndListsFilterFiles()
         Dim form As frmEasyLog = StartWithLog()
@@ -95,10 +102,7 @@ Public Class FormTests
     <Fact>
     Public Sub SecondFilterRunsOnTheFirstFiltersResult()
         Dim form As frmEasyLog = StartWithLog()
-        SelectFilter(form.cb1, "First.ini")
-        Press(form.btnExe1st)
-        SelectFilter(form.cb2, "Second.ini")
-        Press(form.btnExe2nd)
+        RunBothFilters(form)
         Assert.Equal({"00001 error one"}, Lines(form.lstCB2Result.Items))
         Assert.Equal("00001", form.lbl2ndTotal.Text)
     End Sub
@@ -121,10 +125,7 @@ Public Class FormTests
     <Fact>
     Public Sub CompareButtonsShowInputBesideResult()
         Dim form As frmEasyLog = StartWithLog()
-        SelectFilter(form.cb1, "First.ini")
-        Press(form.btnExe1st)
-        SelectFilter(form.cb2, "Second.ini")
-        Press(form.btnExe2nd)
+        RunBothFilters(form)
         form.txtKeyWord.Text = "info"
         Press(form.btnQuick)
         Press(form.btnComp1st)
