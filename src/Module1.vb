@@ -24,8 +24,8 @@ Module Module1
 
     ''' <summary>
     ''' Returns the value under key n in the named section of the filter file at iniPath, without
-    ''' surrounding spaces, or Nothing when the section or the key is not there. Section and key
-    ''' names match whatever their case.
+    ''' surrounding spaces, or Nothing when the section or the key is not there. Section names
+    ''' match whatever their case.
     ''' </summary>
     Public Function GetINIValue(ByVal iniPath As String, ByVal section As String, ByVal n As Integer) As String
         Dim inSection As Boolean = False
