@@ -970,11 +970,11 @@ Module Module1
             strContents = objReader.ReadToEnd()
             objReader.Close()
             Dim NoOfLines As Integer
-            ' The line count is the number of line feeds. A last line with no trailing line feed
-            ' is therefore neither counted nor read: "a" & vbLf & "b" counts 1, and only "a" is
-            ' added.
+            ' The line count is the number of line feeds, plus one for a last line with no
+            ' trailing line feed: "a" & vbLf & "b" counts 2, and both lines are read.
             Dim r2 As New Regex(vbLf)
             NoOfLines = r2.Matches(strContents).Count
+            If strContents <> "" And Not strContents.EndsWith(vbLf) Then NoOfLines += 1
             'view lines read in counter and set count text to no of lines
             frmEasyLog.lblTotaLines.Text = NoOfLines.ToString("00000")
             frmEasyLog.lblOriginalLines.Text = NoOfLines.ToString("00000")

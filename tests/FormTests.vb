@@ -3,9 +3,10 @@ Imports EasyLog
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class FormTests
-    ' Blank line 3 is dropped; the numbers are the lines' places in the file.
+    ' Blank line 3 is dropped; the numbers are the lines' places in the file. The last line has
+    ' no line feed after it.
     Private Const LogText As String = "Error one" & vbLf & "info start" & vbLf & " " & vbLf &
-        "warn Failed to load" & vbLf & "Info: path not found" & vbLf & "debug ok" & vbLf
+        "warn Failed to load" & vbLf & "Info: path not found" & vbLf & "debug ok"
 
     ''' <summary>
     ''' Writes the test's filter files, starts the main window afresh on this thread as the
