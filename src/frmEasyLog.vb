@@ -140,7 +140,7 @@ Partial Public Class frmEasyLog
 
     ''' <summary>
     ''' Runs the three 1st-filter passes in order, updating the count after each one, then drops
-    ''' duplicate lines.
+    ''' duplicate lines and sets the count to the lines listed.
     ''' </summary>
     Private Sub btnExe1st_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExe1st.Click
         ' Tab index 1 is "Log File After 1st Filter".
@@ -220,6 +220,7 @@ Partial Public Class frmEasyLog
             lstCB1Result.Items.Remove(S)
         Next
         lstCB1Result.Sorted = False
+        lbl1stTotal.Text = lstCB1Result.Items.Count.ToString("00000")
 
         btnComp1st.Enabled = True
         btnExport1st.Enabled = True
@@ -312,7 +313,8 @@ Partial Public Class frmEasyLog
     End Sub
 
     ''' <summary>
-    ''' Runs the 2nd filter passes, then applies the same duplicate removal as the 1st filter.
+    ''' Runs the 2nd filter passes, then applies the same duplicate removal and final count as the
+    ''' 1st filter.
     ''' </summary>
     Private Sub btnExe2nd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExe2nd.Click
 
@@ -389,6 +391,7 @@ Partial Public Class frmEasyLog
             lstCB2Result.Items.Remove(S)
         Next
         lstCB2Result.Sorted = False
+        lbl2ndTotal.Text = lstCB2Result.Items.Count.ToString("00000")
 
         btnComp2nd.Enabled = True
         btnExport2nd.Enabled = True

@@ -14,11 +14,11 @@ Public Class FormTests
     ''' </summary>
     Private Shared Function StartWithLog() As frmEasyLog
         Dim filters As String = Path.Combine(Application.StartupPath, "Filters")
-        ' Key 3 stands after a gap, so it is never read.
+        ' Key 3 stands after a gap, so it is never read. "error one" is selected by two values.
         File.WriteAllText(Path.Combine(filters, "First.ini"),
             "[StartsWith]" & vbCrLf & " 1 = ERROR " & vbCrLf & "3=info" & vbCrLf &
-            "[contains]" & vbCrLf & "1=failed" & vbCrLf & "[EndsWith]" & vbCrLf & "1=ok" & vbCrLf)
-        File.WriteAllText(Path.Combine(filters, "Second.ini"), "[Contains]" & vbCrLf & "1=error" & vbCrLf)
+            "[contains]" & vbCrLf & "1=failed" & vbCrLf & "[EndsWith]" & vbCrLf & "1=ok" & vbCrLf & "2=one" & vbCrLf)
+        File.WriteAllText(Path.Combine(filters, "Second.ini"), "[Contains]" & vbCrLf & "1=error" & vbCrLf & "2=one" & vbCrLf)
         With Global.EasyLog.My.MyProject.Forms
             .frmEasyLog = Nothing
             .Form1 = Nothing
