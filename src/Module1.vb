@@ -190,6 +190,7 @@ Module Module1
             Catch ex As Exception
 
             End Try
+            objReader.Close()
             n = n + 1
         Loop Until n > 50 'get new ini filter value
     End Function
@@ -1005,6 +1006,7 @@ Module Module1
 
             End If
         Next
+        objReader.Close()
         frmEasyLog.lblstatus.Text = "Complete"
         frmEasyLog.lblstatus.Refresh()
         ' From here lblTotaLines holds the number of kept, non-blank lines, which the first-stage

@@ -76,6 +76,8 @@ Public Class FormTests
         Assert.Equal("00006", form.lblOriginalLines.Text)
         Assert.Equal("5", form.lblTotaLines.Text)
         Assert.Equal("1", form.lblBlanks.Text)
+        ' Once the lines are listed, the log is no longer held open.
+        File.WriteAllText(Module1.LogFile, "")
     End Sub
 
     <Fact>
