@@ -195,7 +195,6 @@ Module Module1
         Loop Until n > 50 'get new ini filter value
     End Function
 
-    '2
     Public Function Do_cb1_Exc_Startswith()
         'copy to listbox 2
         Dim count As Integer
@@ -360,7 +359,6 @@ Module Module1
         Loop Until n > 50 'get new ini filter value
     End Function
 
-    '3
     Public Function Do_cb2_Startswith()
         ' Second stage: it scans lstCB1Result, the output of the first stage, and adds matches to
         ' lstCB2Result, which chains the two filters.
@@ -488,7 +486,6 @@ Module Module1
         Loop Until n > 50 'get new ini filter value
     End Function
 
-    '4
     Public Function Do_cb2_Exc_Startswith()
         ' Exclude mode for the second stage starts from a copy of the first stage's results, not
         ' of lstOriginal.
@@ -751,7 +748,6 @@ Module Module1
 
     End Function
 
-    '6.1
     Public Function Do_Quick_Exc_Startswith()
 
         ' Quick exclude copies lstOriginal into lstQuick and removes matches from the copy. An
