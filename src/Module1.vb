@@ -20,7 +20,7 @@ Module Module1
     Friend Blanks As Integer
     Friend LineNumber As Integer
     'ini
-    Friend iniStartWith As String
+    Friend iniValue As String
 
     ''' <summary>
     ''' Returns the value under key n in the named section of the filter file at iniPath, without
@@ -58,7 +58,7 @@ Module Module1
             Try
                 ' Any exception while reading the filter file leaves the method at once, keeping
                 ' whatever matches were already added.
-                iniStartWith = GetINIValue(Module1.MyIniFolder & "\" & frmEasyLog.cb1.Text, "StartsWith", n)
+                iniValue = GetINIValue(Module1.MyIniFolder & "\" & frmEasyLog.cb1.Text, "StartsWith", n)
 
             Catch ex As Exception
                 Exit Function
@@ -67,11 +67,11 @@ Module Module1
             ' Comparing a String with Nothing in VB is also true for an empty string, so a missing
             ' or empty entry ends the whole method. Values after a gap at position n are never
             ' read, and at most 50 values are read per key.
-            If iniStartWith = Nothing Then Exit Function
+            If iniValue = Nothing Then Exit Function
 
             frmEasyLog.lblCriteria.Text = "StartsWith"
             frmEasyLog.lblCriteria.Refresh()
-            frmEasyLog.lblUserinivalue.Text = iniStartWith
+            frmEasyLog.lblUserinivalue.Text = iniValue
             frmEasyLog.lblUserinivalue.Refresh()
 
             'get total number of items
@@ -93,7 +93,7 @@ Module Module1
                     Dim stripped As String = AtLine.Substring(6, AtLine.Length - 6)
                     ' Stored lines were lowered when loaded, so lowering the filter value makes
                     ' the match ignore case.
-                    If stripped.StartsWith(iniStartWith.ToLower) Then
+                    If stripped.StartsWith(iniValue.ToLower) Then
                         ' The result list is not cleared here, so a line that matches two values
                         ' of the filter file is added twice. Example: with Contains values "err"
                         ' and "or", the line "00004 error" appears two times.
@@ -118,16 +118,16 @@ Module Module1
             frmEasyLog.lstCB1Result.Refresh()
             'get value from ini 1 by 1
             Try
-                iniStartWith = GetINIValue(Module1.MyIniFolder & "\" & frmEasyLog.cb1.Text, "Contains", n)
+                iniValue = GetINIValue(Module1.MyIniFolder & "\" & frmEasyLog.cb1.Text, "Contains", n)
 
             Catch ex As Exception
                 Exit Function
             End Try
 
-            If iniStartWith = Nothing Then Exit Function
+            If iniValue = Nothing Then Exit Function
             frmEasyLog.lblCriteria.Text = "Contains"
             frmEasyLog.lblCriteria.Refresh()
-            frmEasyLog.lblUserinivalue.Text = iniStartWith
+            frmEasyLog.lblUserinivalue.Text = iniValue
             frmEasyLog.lblUserinivalue.Refresh()
             'get total number of items
             Try
@@ -138,7 +138,7 @@ Module Module1
                     frmEasyLog.lstOriginal.SelectedIndex = Line
                     Dim AtLine As String = frmEasyLog.lstOriginal.SelectedItems(frmEasyLog.lstOriginal.SelectedValue)
                     Dim stripped As String = AtLine.Substring(6, AtLine.Length - 6)
-                    If stripped.Contains(iniStartWith.ToLower) Then
+                    If stripped.Contains(iniValue.ToLower) Then
                         frmEasyLog.lstCB1Result.Items.Add(AtLine)
                         frmEasyLog.lblstatus.Text = "Adding :" & AtLine
                         frmEasyLog.lblstatus.Refresh()
@@ -160,16 +160,16 @@ Module Module1
             frmEasyLog.lstCB1Result.Refresh()
             'get value from ini 1 by 1
             Try
-                iniStartWith = GetINIValue(MyIniFolder & "\" & frmEasyLog.cb1.Text, "EndsWith", n)
+                iniValue = GetINIValue(MyIniFolder & "\" & frmEasyLog.cb1.Text, "EndsWith", n)
 
             Catch ex As Exception
                 Exit Function
             End Try
 
-            If iniStartWith = Nothing Then Exit Function
+            If iniValue = Nothing Then Exit Function
             frmEasyLog.lblCriteria.Text = "EndsWith"
             frmEasyLog.lblCriteria.Refresh()
-            frmEasyLog.lblUserinivalue.Text = iniStartWith
+            frmEasyLog.lblUserinivalue.Text = iniValue
             frmEasyLog.lblUserinivalue.Refresh()
 
             Try
@@ -181,7 +181,7 @@ Module Module1
                     frmEasyLog.lstOriginal.SelectedIndex = Line
                     Dim AtLine As String = frmEasyLog.lstOriginal.SelectedItems(frmEasyLog.lstOriginal.SelectedValue)
                     Dim stripped As String = AtLine.Substring(6, AtLine.Length - 6)
-                    If stripped.EndsWith(iniStartWith.ToLower) Then
+                    If stripped.EndsWith(iniValue.ToLower) Then
                         frmEasyLog.lstCB1Result.Items.Add(AtLine)
                         frmEasyLog.lblstatus.Text = "Adding :" & AtLine
                         frmEasyLog.lblstatus.Refresh()
@@ -211,16 +211,16 @@ Module Module1
             frmEasyLog.lstCB1Result.Refresh()
 
             Try
-                iniStartWith = GetINIValue(MyIniFolder & "\" & frmEasyLog.cb1.Text, "StartsWith", n)
+                iniValue = GetINIValue(MyIniFolder & "\" & frmEasyLog.cb1.Text, "StartsWith", n)
 
             Catch ex As Exception
                 Exit Function
             End Try
 
-            If iniStartWith = Nothing Then Exit Function
+            If iniValue = Nothing Then Exit Function
             frmEasyLog.lblCriteria.Text = "StartsWith"
             frmEasyLog.lblCriteria.Refresh()
-            frmEasyLog.lblUserinivalue.Text = iniStartWith
+            frmEasyLog.lblUserinivalue.Text = iniValue
             frmEasyLog.lblUserinivalue.Refresh()
 
             'get total number of items
@@ -242,7 +242,7 @@ Module Module1
                 Dim stripped As String = AtLine.Substring(6, AtLine.Length - 6)
                 ' A line removed by one filter value is gone before the next value is read, so
                 ' later values test only the lines that are left.
-                If stripped.StartsWith(iniStartWith.ToLower) Then
+                If stripped.StartsWith(iniValue.ToLower) Then
                     Try
                         frmEasyLog.lstCB1Result.Items.RemoveAt(Line)
                         frmEasyLog.lblstatus.Text = "Removing :" & AtLine
@@ -272,14 +272,14 @@ Module Module1
             'get only keyword check sentence
             frmEasyLog.lstCB1Result.Refresh()
             Try
-                iniStartWith = GetINIValue(MyIniFolder & "\" & frmEasyLog.cb1.Text, "Contains", n)
+                iniValue = GetINIValue(MyIniFolder & "\" & frmEasyLog.cb1.Text, "Contains", n)
             Catch ex As Exception
                 Exit Function
             End Try
-            If iniStartWith = Nothing Then Exit Function
+            If iniValue = Nothing Then Exit Function
             frmEasyLog.lblCriteria.Text = "Contains"
             frmEasyLog.lblCriteria.Refresh()
-            frmEasyLog.lblUserinivalue.Text = iniStartWith
+            frmEasyLog.lblUserinivalue.Text = iniValue
             frmEasyLog.lblUserinivalue.Refresh()
             'get total number of items
             Dim LineLimit As Integer = frmEasyLog.lstCB1Result.Items.Count
@@ -294,7 +294,7 @@ Module Module1
                 frmEasyLog.lstCB1Result.SelectedIndex = Line
                 Dim AtLine As String = frmEasyLog.lstCB1Result.SelectedItems(frmEasyLog.lstCB1Result.SelectedValue)
                 Dim stripped As String = AtLine.Substring(6, AtLine.Length - 6)
-                If stripped.Contains(iniStartWith.ToLower) Then
+                If stripped.Contains(iniValue.ToLower) Then
                     Try
                         frmEasyLog.lstCB1Result.Items.RemoveAt(Line)
                         frmEasyLog.lblstatus.Text = "Removing :" & AtLine
@@ -320,14 +320,14 @@ Module Module1
         Do '50 Times
             frmEasyLog.lstCB1Result.Refresh()
             Try
-                iniStartWith = GetINIValue(MyIniFolder & "\" & frmEasyLog.cb1.Text, "EndsWith", n)
+                iniValue = GetINIValue(MyIniFolder & "\" & frmEasyLog.cb1.Text, "EndsWith", n)
             Catch ex As Exception
                 Exit Function
             End Try
-            If iniStartWith = Nothing Then Exit Function
+            If iniValue = Nothing Then Exit Function
             frmEasyLog.lblCriteria.Text = "EndsWith"
             frmEasyLog.lblCriteria.Refresh()
-            frmEasyLog.lblUserinivalue.Text = iniStartWith
+            frmEasyLog.lblUserinivalue.Text = iniValue
             frmEasyLog.lblUserinivalue.Refresh()
             'get total number of items
             Dim LineLimit As Integer = frmEasyLog.lstCB1Result.Items.Count
@@ -342,7 +342,7 @@ Module Module1
                 frmEasyLog.lstCB1Result.SelectedIndex = Line
                 Dim AtLine As String = frmEasyLog.lstCB1Result.SelectedItems(frmEasyLog.lstCB1Result.SelectedValue)
                 Dim stripped As String = AtLine.Substring(6, AtLine.Length - 6)
-                If stripped.EndsWith(iniStartWith.ToLower) Then
+                If stripped.EndsWith(iniValue.ToLower) Then
                     Try
                         frmEasyLog.lstCB1Result.Items.RemoveAt(Line)
                         frmEasyLog.lblstatus.Text = "Removing :" & AtLine
@@ -366,17 +366,17 @@ Module Module1
         Do '50 Times
             'get value from ini
             Try
-                iniStartWith = GetINIValue(MyIniFolder & "\" & frmEasyLog.cb2.Text, "StartsWith", n)
+                iniValue = GetINIValue(MyIniFolder & "\" & frmEasyLog.cb2.Text, "StartsWith", n)
 
             Catch ex As Exception
                 Exit Function
             End Try
 
-            If iniStartWith = Nothing Then Exit Function
+            If iniValue = Nothing Then Exit Function
 
             frmEasyLog.lblCriteria.Text = "StartsWith"
             frmEasyLog.lblCriteria.Refresh()
-            frmEasyLog.lblUserinivalue.Text = iniStartWith
+            frmEasyLog.lblUserinivalue.Text = iniValue
             frmEasyLog.lblUserinivalue.Refresh()
 
             'get total number of items
@@ -392,7 +392,7 @@ Module Module1
                     frmEasyLog.lstCB1Result.SelectedIndex = Line
                     Dim AtLine As String = frmEasyLog.lstCB1Result.SelectedItems(frmEasyLog.lstCB1Result.SelectedValue)
                     Dim stripped As String = AtLine.Substring(6, AtLine.Length - 6)
-                    If stripped.StartsWith(iniStartWith.ToLower) Then
+                    If stripped.StartsWith(iniValue.ToLower) Then
                         frmEasyLog.lstCB2Result.Items.Add(AtLine)
                         frmEasyLog.lblstatus.Text = "Adding :" & AtLine
                         frmEasyLog.lblstatus.Refresh()
@@ -410,16 +410,16 @@ Module Module1
         Do '50 Times
             'get value from ini
             Try
-                iniStartWith = GetINIValue(MyIniFolder & "\" & frmEasyLog.cb2.Text, "Contains", n)
+                iniValue = GetINIValue(MyIniFolder & "\" & frmEasyLog.cb2.Text, "Contains", n)
 
             Catch ex As Exception
                 Exit Function
             End Try
 
-            If iniStartWith = Nothing Then Exit Function
+            If iniValue = Nothing Then Exit Function
             frmEasyLog.lblCriteria.Text = "Contains"
             frmEasyLog.lblCriteria.Refresh()
-            frmEasyLog.lblUserinivalue.Text = iniStartWith
+            frmEasyLog.lblUserinivalue.Text = iniValue
             frmEasyLog.lblUserinivalue.Refresh()
 
             'get total number of items
@@ -431,7 +431,7 @@ Module Module1
                     frmEasyLog.lstCB1Result.SelectedIndex = Line
                     Dim AtLine As String = frmEasyLog.lstCB1Result.SelectedItems(frmEasyLog.lstCB1Result.SelectedValue)
                     Dim stripped As String = AtLine.Substring(6, AtLine.Length - 6)
-                    If stripped.Contains(iniStartWith.ToLower) Then
+                    If stripped.Contains(iniValue.ToLower) Then
                         frmEasyLog.lstCB2Result.Items.Add(AtLine)
                         frmEasyLog.lblstatus.Text = "Adding :" & AtLine
                         frmEasyLog.lblstatus.Refresh()
@@ -450,16 +450,16 @@ Module Module1
         Do '50 Times
             'get value from ini
             Try
-                iniStartWith = GetINIValue(MyIniFolder & "\" & frmEasyLog.cb2.Text, "EndsWith", n)
+                iniValue = GetINIValue(MyIniFolder & "\" & frmEasyLog.cb2.Text, "EndsWith", n)
 
             Catch ex As Exception
                 Exit Function
             End Try
 
-            If iniStartWith = Nothing Then Exit Function
+            If iniValue = Nothing Then Exit Function
             frmEasyLog.lblCriteria.Text = "EndsWith"
             frmEasyLog.lblCriteria.Refresh()
-            frmEasyLog.lblUserinivalue.Text = iniStartWith
+            frmEasyLog.lblUserinivalue.Text = iniValue
             frmEasyLog.lblUserinivalue.Refresh()
 
             'get total number of items
@@ -471,7 +471,7 @@ Module Module1
                     frmEasyLog.lstCB1Result.SelectedIndex = Line
                     Dim AtLine As String = frmEasyLog.lstCB1Result.SelectedItems(frmEasyLog.lstCB1Result.SelectedValue)
                     Dim stripped As String = AtLine.Substring(6, AtLine.Length - 6)
-                    If stripped.EndsWith(iniStartWith.ToLower) Then
+                    If stripped.EndsWith(iniValue.ToLower) Then
                         frmEasyLog.lstCB2Result.Items.Add(AtLine)
                         frmEasyLog.lblstatus.Text = "Adding :" & AtLine
                         frmEasyLog.lblstatus.Refresh()
@@ -501,18 +501,18 @@ Module Module1
 
             'get value from ini 1 by 1
             Try
-                iniStartWith = GetINIValue(MyIniFolder & "\" & frmEasyLog.cb2.Text, "StartsWith", n)
+                iniValue = GetINIValue(MyIniFolder & "\" & frmEasyLog.cb2.Text, "StartsWith", n)
 
             Catch ex As Exception
                 Exit Function
             End Try
 
-            If iniStartWith = Nothing Then Exit Function
+            If iniValue = Nothing Then Exit Function
 
 
             frmEasyLog.lblCriteria.Text = "StartsWith"
             frmEasyLog.lblCriteria.Refresh()
-            frmEasyLog.lblUserinivalue.Text = iniStartWith
+            frmEasyLog.lblUserinivalue.Text = iniValue
             frmEasyLog.lblUserinivalue.Refresh()
 
             'get total number of items
@@ -528,7 +528,7 @@ Module Module1
                 frmEasyLog.lstCB2Result.SelectedIndex = Line
                 Dim AtLine As String = frmEasyLog.lstCB2Result.SelectedItems(frmEasyLog.lstCB2Result.SelectedValue)
                 Dim stripped As String = AtLine.Substring(6, AtLine.Length - 6)
-                If stripped.StartsWith(iniStartWith.ToLower) Then
+                If stripped.StartsWith(iniValue.ToLower) Then
                     Try
                         frmEasyLog.lstCB2Result.Items.RemoveAt(Line)
                         frmEasyLog.lblstatus.Text = "Removing :" & AtLine
@@ -557,17 +557,17 @@ Module Module1
 
             'get only keyword check sentence
             Try
-                iniStartWith = GetINIValue(MyIniFolder & "\" & frmEasyLog.cb2.Text, "Contains", n)
+                iniValue = GetINIValue(MyIniFolder & "\" & frmEasyLog.cb2.Text, "Contains", n)
 
             Catch ex As Exception
                 Exit Function
             End Try
 
-            If iniStartWith = Nothing Then Exit Function
+            If iniValue = Nothing Then Exit Function
 
             frmEasyLog.lblCriteria.Text = "Contains"
             frmEasyLog.lblCriteria.Refresh()
-            frmEasyLog.lblUserinivalue.Text = iniStartWith
+            frmEasyLog.lblUserinivalue.Text = iniValue
 
             frmEasyLog.lblUserinivalue.Refresh()
 
@@ -588,7 +588,7 @@ Module Module1
                 frmEasyLog.lstCB2Result.SelectedIndex = Line
                 Dim AtLine As String = frmEasyLog.lstCB2Result.SelectedItems(frmEasyLog.lstCB2Result.SelectedValue)
                 Dim stripped As String = AtLine.Substring(6, AtLine.Length - 6)
-                If stripped.Contains(iniStartWith.ToLower) Then
+                If stripped.Contains(iniValue.ToLower) Then
                     Try
                         frmEasyLog.lstCB2Result.Items.RemoveAt(Line)
                         frmEasyLog.lblstatus.Text = "Removing :" & AtLine
@@ -613,18 +613,18 @@ Module Module1
         Do '50 Times
 
             Try
-                iniStartWith = GetINIValue(MyIniFolder & "\" & frmEasyLog.cb2.Text, "EndsWith", n)
+                iniValue = GetINIValue(MyIniFolder & "\" & frmEasyLog.cb2.Text, "EndsWith", n)
 
             Catch ex As Exception
                 Exit Function
             End Try
 
 
-            If iniStartWith = Nothing Then Exit Function
+            If iniValue = Nothing Then Exit Function
 
             frmEasyLog.lblCriteria.Text = "EndsWith"
             frmEasyLog.lblCriteria.Refresh()
-            frmEasyLog.lblUserinivalue.Text = iniStartWith
+            frmEasyLog.lblUserinivalue.Text = iniValue
             frmEasyLog.lblUserinivalue.Refresh()
             'get total number of items
             Dim LineLimit As Integer = frmEasyLog.lstCB2Result.Items.Count
@@ -643,7 +643,7 @@ Module Module1
                 frmEasyLog.lstCB2Result.SelectedIndex = Line
                 Dim AtLine As String = frmEasyLog.lstCB2Result.SelectedItems(frmEasyLog.lstCB2Result.SelectedValue)
                 Dim stripped As String = AtLine.Substring(6, AtLine.Length - 6)
-                If stripped.EndsWith(iniStartWith.ToLower) Then
+                If stripped.EndsWith(iniValue.ToLower) Then
                     Try
                         frmEasyLog.lstCB2Result.Items.RemoveAt(Line)
                         frmEasyLog.lblstatus.Text = "Removing :" & AtLine
