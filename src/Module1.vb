@@ -766,15 +766,15 @@ Module Module1
         frmEasyLog.lblUserinivalue.Text = frmEasyLog.txtKeyWord.Text
         frmEasyLog.lblUserinivalue.Refresh()
         'get total number of items
-        Dim Hecount As Integer = frmEasyLog.lstQuick.Items.Count
-        For count = 0 To Hecount
+        Dim LineLimit As Integer = frmEasyLog.lstQuick.Items.Count
+        For count = 0 To LineLimit
             frmEasyLog.lblReadingquick.Text = count.ToString("00000")
             frmEasyLog.lblReadingquick.Refresh()
 
-            Hecount = frmEasyLog.lstQuick.Items.Count
+            LineLimit = frmEasyLog.lstQuick.Items.Count
             ' As in the filter-file methods, the For bound is fixed on entry, so this fresh count
             ' is what ends the loop after removals.
-            If count = Hecount Then Exit For
+            If count = LineLimit Then Exit For
 
             frmEasyLog.lblReadingOrg.Text = count.ToString
             frmEasyLog.lblReadingOrg.Refresh()
@@ -789,7 +789,7 @@ Module Module1
                     frmEasyLog.lblstatus.Text = "Removing :" & AtLine
                     ' Step back one so the item that moved into this index is tested too.
                     count = count - 1
-                    Hecount = frmEasyLog.lstQuick.Items.Count
+                    LineLimit = frmEasyLog.lstQuick.Items.Count
                     frmEasyLog.lblstatus.Refresh()
                 Catch ex As Exception
 
@@ -814,15 +814,15 @@ Module Module1
         frmEasyLog.lblUserinivalue.Text = frmEasyLog.txtKeyWord.Text
         frmEasyLog.lblUserinivalue.Refresh()
         'get total number of items
-        Dim Hecount As Integer = frmEasyLog.lstQuick.Items.Count
-        For count = 0 To Hecount
+        Dim LineLimit As Integer = frmEasyLog.lstQuick.Items.Count
+        For count = 0 To LineLimit
 
             frmEasyLog.lblReadingquick.Text = count.ToString("00000")
             frmEasyLog.lblReadingquick.Refresh()
 
-            Hecount = frmEasyLog.lstQuick.Items.Count
+            LineLimit = frmEasyLog.lstQuick.Items.Count
 
-            If count = Hecount Then Exit For
+            If count = LineLimit Then Exit For
 
             frmEasyLog.lblReadingOrg.Text = count.ToString
             frmEasyLog.lblReadingOrg.Refresh()
@@ -836,7 +836,7 @@ Module Module1
                     frmEasyLog.lstQuick.Items.RemoveAt(count)
                     frmEasyLog.lblstatus.Text = "Removing :" & AtLine
                     count = count - 1
-                    Hecount = frmEasyLog.lstQuick.Items.Count
+                    LineLimit = frmEasyLog.lstQuick.Items.Count
                     frmEasyLog.lblstatus.Refresh()
                 Catch ex As Exception
 
@@ -860,13 +860,13 @@ Module Module1
         frmEasyLog.lblUserinivalue.Text = frmEasyLog.txtKeyWord.Text
         frmEasyLog.lblUserinivalue.Refresh()
         'get total number of items
-        Dim Hecount As Integer = frmEasyLog.lstQuick.Items.Count
-        For count = 0 To Hecount
+        Dim LineLimit As Integer = frmEasyLog.lstQuick.Items.Count
+        For count = 0 To LineLimit
             frmEasyLog.lblReadingquick.Text = count.ToString("00000")
             frmEasyLog.lblReadingquick.Refresh()
 
-            Hecount = frmEasyLog.lstQuick.Items.Count
-            If count = Hecount Then Exit For
+            LineLimit = frmEasyLog.lstQuick.Items.Count
+            If count = LineLimit Then Exit For
 
             frmEasyLog.lblReadingOrg.Text = count.ToString
             frmEasyLog.lblReadingOrg.Refresh()
@@ -880,7 +880,7 @@ Module Module1
                     frmEasyLog.lstQuick.Items.RemoveAt(count)
                     frmEasyLog.lblstatus.Text = "Removing :" & AtLine
                     count = count - 1
-                    Hecount = frmEasyLog.lstQuick.Items.Count
+                    LineLimit = frmEasyLog.lstQuick.Items.Count
                     frmEasyLog.lblstatus.Refresh()
                 Catch ex As Exception
 
