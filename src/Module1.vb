@@ -942,12 +942,12 @@ Module Module1
         Dim fileEntries As String() = Directory.GetFiles(Module1.MyIniFolder)
         Dim fileName As String
         For Each fileName In fileEntries
-            Dim TextBeforeMe As String
+            Dim filterFile As String
             ' GetFileName drops the folder at the separator that the system gives: "\" on Windows,
             ' "/" under Mono elsewhere.
-            TextBeforeMe = Path.GetFileName(fileName)
-            frmEasyLog.cb1.Items.Add(TextBeforeMe)
-            frmEasyLog.cb2.Items.Add(TextBeforeMe)
+            filterFile = Path.GetFileName(fileName)
+            frmEasyLog.cb1.Items.Add(filterFile)
+            frmEasyLog.cb2.Items.Add(filterFile)
         Next fileName
     End Function
 
@@ -969,8 +969,8 @@ Module Module1
             Dim NoOfLines As Integer
             ' The line count is the number of line feeds, plus one for a last line with no
             ' trailing line feed: "a" & vbLf & "b" counts 2, and both lines are read.
-            Dim r2 As New Regex(vbLf)
-            NoOfLines = r2.Matches(strContents).Count
+            Dim lineFeed As New Regex(vbLf)
+            NoOfLines = lineFeed.Matches(strContents).Count
             If strContents <> "" And Not strContents.EndsWith(vbLf) Then NoOfLines += 1
             'view lines read in counter and set count text to no of lines
             frmEasyLog.lblTotaLines.Text = NoOfLines.ToString("00000")

@@ -402,7 +402,7 @@ Partial Public Class frmEasyLog
     ''' Only the Checked state is read by btnQuick_Click; the text just names the include or exclude
     ''' mode.
     ''' </summary>
-    Private Sub CheckBox5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckquick.CheckedChanged
+    Private Sub ckquick_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckquick.CheckedChanged
         If ckquick.Checked = True Then
             ckquick.Text = "Only Show keyword Selection"
         Else
